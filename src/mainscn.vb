@@ -11,7 +11,7 @@ Public Class mainscn
     End Function
     Function IsConnected() As Boolean
         Try
-            Return My.Computer.Network.Ping("72.30.2.43")
+            Return My.Computer.Network.Ping(System.Configuration.ConfigurationManager.AppSettings("PingHost"))
         Catch ex As Exception
             Return False
         End Try
@@ -34,7 +34,7 @@ Public Class mainscn
 
     Private Sub WC_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles WC.DownloadProgressChanged
         Control.CheckForIllegalCrossThreadCalls = False
-        If ProgressBar1.Value = 100 Then
+        If e.ProgressPercentage = 100 And Me.Height = 482 Then
             ProgressBar1.Value = 0
             Me.Height = 339
             Label1.Enabled = True
@@ -171,6 +171,7 @@ Public Class mainscn
                     separator.Visible = False
                   
                 End If
+                responseUp.Close()
             End If
         Else
             If Not IO.File.Exists(CurDir() & "\data\audiolib.landarel") = True Then
@@ -364,6 +365,19 @@ Public Class mainscn
 
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startbtn.Click
 
+        If ComboBox1.Text = "Matroska Audio File (.mka)" Then convertto.Text = ("mka")
+        If ComboBox1.Text = "Audio Codec 3 File (.ac3)" Then convertto.Text = ("ac3")
+        If ComboBox1.Text = "Advanced Audio Coding (.aac)" Then convertto.Text = ("aac")
+        If ComboBox1.Text = "MPEG 4 Audio(.m4a)" Then convertto.Text = ("m4a")
+        If ComboBox1.Text = "MPEG Layer II Compressed Audio File (.mp2)" Then convertto.Text = ("mp2")
+        If ComboBox1.Text = "Real Audio (.ra)" Then convertto.Text = ("ra")
+        If ComboBox1.Text = "Audio File (.au)" Then convertto.Text = ("au")
+        If ComboBox1.Text = "Free Lossless Audio Codec (.flac)" Then convertto.Text = ("flac")
+        If ComboBox1.Text = "Waveform Audio File Format (.wav)" Then convertto.Text = ("wav")
+        If ComboBox1.Text = "MPEG Layer 3 (.mp3)" Then convertto.Text = ("mp3")
+        If ComboBox1.Text = "Windows Media Audio (.wma)" Then convertto.Text = ("wma")
+        If ComboBox1.Text = "Ogg Vorbis (.ogg)" Then convertto.Text = ("ogg")
+        If ComboBox1.Text = "Audio Interchange File Format (.aiff)" Then convertto.Text = ("aiff")
         If IO.File.Exists(TextBox2.Text & "\" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "." & convertto.Text) Then
             MsgBox(alreadyexists.Text, vbExclamation)
         Else
@@ -374,19 +388,6 @@ Public Class mainscn
                         Directory.CreateDirectory(CurDir() & "\Converted Files")
                     End If
                 End If
-                If ComboBox1.Text = "Matroska Audio File (.mka)" Then convertto.Text = ("mka")
-                If ComboBox1.Text = "Audio Codec 3 File (.ac3)" Then convertto.Text = ("ac3")
-                If ComboBox1.Text = "Advanced Audio Coding (.aac)" Then convertto.Text = ("aac")
-                If ComboBox1.Text = "MPEG 4 Audio(.m4a)" Then convertto.Text = ("m4a")
-                If ComboBox1.Text = "MPEG Layer II Compressed Audio File (.mp2)" Then convertto.Text = ("mp2")
-                If ComboBox1.Text = "Real Audio (.ra)" Then convertto.Text = ("ra")
-                If ComboBox1.Text = "Audio File (.au)" Then convertto.Text = ("au")
-                If ComboBox1.Text = "Free Lossless Audio Codec (.flac)" Then convertto.Text = ("flac")
-                If ComboBox1.Text = "Waveform Audio File Format (.wav)" Then convertto.Text = ("wav")
-                If ComboBox1.Text = "MPEG Layer 3 (.mp3)" Then convertto.Text = ("mp3")
-                If ComboBox1.Text = "Windows Media Audio (.wma)" Then convertto.Text = ("wma")
-                If ComboBox1.Text = "Ogg Vorbis (.ogg)" Then convertto.Text = ("ogg")
-                If ComboBox1.Text = "Audio Interchange File Format (.aiff)" Then convertto.Text = ("aiff")
                 If TextBox2.Text = "" Or ComboBox1.Text = "" Or ComboBox2.Text = "" Then
                     MsgBox(allfields.Text, vbExclamation)
                 Else
@@ -717,7 +718,7 @@ Public Class mainscn
             Dim strOutput As String
             strOutput = TextBox2.Text & "\" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "." & convertto.Text
             converting.StartInfo.Arguments = " -i " & Chr(34) & strInput _
-            & Chr(34) & " " & qualitytxt.Text & " " & Chr(34) & strOutput & ""
+            & Chr(34) & " " & qualitytxt.Text & " " & Chr(34) & strOutput & Chr(34)
 
             ' run the program:
             converting.Start()

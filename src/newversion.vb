@@ -32,11 +32,13 @@ Public Class newversion
             Dim s As HttpWebResponse = DirectCast(wr.GetResponse(), HttpWebResponse)
             Dim sr As New System.IO.StreamReader(s.GetResponseStream())
             TextBox2.Text = sr.ReadToEnd()
+            s.Close()
             '🔃 Citirea versiunii noi.
             Dim wr1 As HttpWebRequest = DirectCast(HttpWebRequest.Create("http://updates.example/audio-con/version.txt"), HttpWebRequest)
             Dim s1 As HttpWebResponse = DirectCast(wr1.GetResponse(), HttpWebResponse)
             Dim sr1 As New System.IO.StreamReader(s1.GetResponseStream())
             Button1.Text = clickheretodl.Text & sr1.ReadToEnd()
+            s1.Close()
         Else
             MsgBox(mainscn.serverdown.Text, MsgBoxStyle.Critical)
             Me.Close()
@@ -60,12 +62,12 @@ Public Class newversion
     End Sub
 
     Private Sub WC_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles WC.DownloadProgressChanged
+        ProgressBar1.Value = e.ProgressPercentage
         If ProgressBar1.Value = "100" Then
             TextBox3.Text = "nodl"
             Process.Start(SaveFileDialog1.FileName)
             End
         End If
-        ProgressBar1.Value = e.ProgressPercentage
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

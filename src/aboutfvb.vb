@@ -1,0 +1,3 @@
+Public Class aboutfvb
+
+End Class

@@ -1,0 +1,30 @@
+Imports System.IO
+
+' These go through the update server's stand-in, which the program reaches through http_proxy.
+Public Class UpdateServerTests
+    Inherits Harness
+
+    <Fact>
+    Sub FirstStartDownloadsTheLibraryAndRestoresTheForm()
+        Dim main = Start("127.0.0.1", withLibrary:=False)
+        Assert.True(Pump(Function() Messages.Count > 0, 120))
+        Pump()
+        Assert.Equal({"Audio library updated successfully!"}, Messages)
+        Assert.Equal(LibrarySize, New FileInfo(DataFile("audiolib.landarel")).Length)
+        Assert.Equal(339, main.Height)
+        Assert.True(main.startbtn.Enabled And main.ComboBox1.Enabled And main.ToolStrip1.Enabled)
+    End Sub
+
+    <Fact>
+    Sub NewVersionWindowShowsTheServersNewsAndVersion()
+        Dim main = Start("127.0.0.1")
+        Assert.True(main.updatebtn.Visible)
+        Pump(seconds:=2)
+        main.updatebtn.PerformClick()
+        Pump()
+        Dim server As String = Path.Combine(Application.StartupPath, "..", "..", "..", "..", "stubs", "UpdateServer")
+        Assert.True(My.Forms.newversion.Visible)
+        Assert.Equal(File.ReadAllText(Path.Combine(server, "whatsnew.txt")), My.Forms.newversion.TextBox2.Text)
+        Assert.Equal("Click here to download LANDAREL Audio Converter version " & File.ReadAllText(Path.Combine(server, "version.txt")), My.Forms.newversion.Button1.Text)
+    End Sub
+End Class
