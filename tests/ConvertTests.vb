@@ -13,7 +13,6 @@ Public Class ConvertTests
         main.TextBox1.Text = Input
         main.ComboBox1.SelectedItem = format
         main.ComboBox2.SelectedIndex = quality
-        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Converted Files"))
         Return main
     End Function
 
@@ -42,7 +41,10 @@ Public Class ConvertTests
     Sub ConvertRefusesAnExistingOutputOrAnEmptyChoice(format As String, quality As Integer, outputExists As Boolean, message As String)
         Dim main = Ready(format, quality)
         File.Delete(Output("mp3"))
-        If outputExists Then File.WriteAllText(Output("mp3"), "earlier")
+        If outputExists Then
+            Directory.CreateDirectory(Path.GetDirectoryName(Output("mp3")))
+            File.WriteAllText(Output("mp3"), "earlier")
+        End If
         main.startbtn.PerformClick()
         Pump(Function() Messages.Count > 0)
         Assert.Equal({message}, Messages)

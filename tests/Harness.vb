@@ -12,18 +12,19 @@ Public MustInherit Class Harness
     Public Const Offline As String = "offline.invalid"
     Public Const LibrarySize As Long = 17653248
     Protected ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answered As New HashSet(Of Form)
     Private WithEvents MessageCloser As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
 
     Protected Shared Function DataFile(name As String) As String
         Return Path.Combine(Application.StartupPath, "data", name)
     End Function
 
-    ' Lays out data\ (the audio library's stand-in, padded to the size the program checks, and the saved language),
+    ' Lays out data\ (the audio library's stand-in, padded to libraryLength, and the saved language),
     ' points the ping at pingHost and opens the main window.
-    Protected Function Start(pingHost As String, Optional language As String = "English", Optional withLibrary As Boolean = True) As mainscn
+    Protected Function Start(pingHost As String, Optional language As String = "English", Optional libraryLength As Long = LibrarySize) As mainscn
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        ' Mono caches the config file and its RefreshSection does nothing: the ping host is set in that cache.
-        Dim cached = System.Configuration.ConfigurationManager.AppSettings
+        ' Mono caches the config file at its first read and its RefreshSection does nothing: the ping host is set in that cache.
+        System.Configuration.ConfigurationManager.AppSettings.Get("PingHost")
         Dim configSystem = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim settings = CType(configSystem.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(configSystem), System.Configuration.Configuration).AppSettings.Settings
         settings.Remove("PingHost")
@@ -32,10 +33,10 @@ Public MustInherit Class Harness
         If Directory.Exists("data") Then Directory.Delete("data", True)
         Directory.CreateDirectory("data")
         If language IsNot Nothing Then File.WriteAllText(DataFile("lang.settings.landarel"), language)
-        If withLibrary Then
+        If libraryLength > 0 Then
             File.Copy(Path.Combine(Application.StartupPath, "AudioLib.exe"), DataFile("audiolib.landarel"))
             Using library As New FileStream(DataFile("audiolib.landarel"), FileMode.Open)
-                library.SetLength(LibrarySize)
+                library.SetLength(libraryLength)
             End Using
         End If
         My.Forms.mainscn.Show()
@@ -56,7 +57,7 @@ Public MustInherit Class Harness
 
     Private Sub MessageCloser_Tick(sender As Object, e As EventArgs) Handles MessageCloser.Tick
         For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
+            If box.GetType().Name = "MessageBoxForm" AndAlso Answered.Add(box) Then
                 Messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                 box.BeginInvoke(New MethodInvoker(AddressOf box.Close))
             End If

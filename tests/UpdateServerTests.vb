@@ -4,9 +4,11 @@ Imports System.IO
 Public Class UpdateServerTests
     Inherits Harness
 
-    <Fact>
-    Sub FirstStartDownloadsTheLibraryAndRestoresTheForm()
-        Dim main = Start("127.0.0.1", withLibrary:=False)
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1000)>
+    Sub StartWithoutTheWholeLibraryDownloadsItAndRestoresTheForm(lengthBefore As Long)
+        Dim main = Start("127.0.0.1", libraryLength:=lengthBefore)
         Assert.True(Pump(Function() Messages.Count > 0, 120))
         Pump()
         Assert.Equal({"Audio library updated successfully!"}, Messages)
@@ -19,6 +21,7 @@ Public Class UpdateServerTests
     Sub NewVersionWindowShowsTheServersNewsAndVersion()
         Dim main = Start("127.0.0.1")
         Assert.True(main.updatebtn.Visible)
+        ' A user clicks a moment later: responses left open made this request hang.
         Pump(seconds:=2)
         main.updatebtn.PerformClick()
         Pump()
