@@ -155,7 +155,7 @@ Public Class mainscn
                 Me.Height = 339
             End If
             If IsConnected() Then
-
+                Try
                 Dim requestUp As HttpWebRequest = DirectCast(WebRequest.Create("http://updates.example/audio-con/version.txt"), HttpWebRequest)
 
                 Dim responseUp As HttpWebResponse = DirectCast(requestUp.GetResponse(), HttpWebResponse)
@@ -172,6 +172,9 @@ Public Class mainscn
                   
                 End If
                 responseUp.Close()
+                Catch ex As Exception
+
+                End Try
             End If
         Else
             If Not IO.File.Exists(CurDir() & "\data\audiolib.landarel") = True Then
@@ -338,7 +341,23 @@ Public Class mainscn
             sw.Stop()
             Timer3.Stop()
         Else
-
+            sw.Stop()
+            Timer3.Stop()
+            IO.File.Delete(CurDir() & "\data\audiolib.landarel")
+            Me.Height = 339
+            Label1.Enabled = True
+            Label2.Enabled = True
+            Label5.Enabled = True
+            TextBox1.Enabled = True
+            TextBox2.Enabled = True
+            ComboBox1.Enabled = True
+            Button1.Enabled = True
+            Button2.Enabled = True
+            aq.Enabled = True
+            ComboBox2.Enabled = True
+            startbtn.Enabled = True
+            ToolStrip1.Enabled = True
+            statustxt.Text = idlestat.Text
             MsgBox(errortext.Text & e.Error.Message)
         End If
     End Sub
@@ -388,7 +407,7 @@ Public Class mainscn
                         Directory.CreateDirectory(CurDir() & "\Converted Files")
                     End If
                 End If
-                If TextBox2.Text = "" Or ComboBox1.Text = "" Or ComboBox2.Text = "" Then
+                If TextBox1.Text = "" Or TextBox2.Text = "" Or ComboBox1.Text = "" Or ComboBox2.Text = "" Then
                     MsgBox(allfields.Text, vbExclamation)
                 Else
                     Label1.Enabled = False
@@ -688,7 +707,7 @@ Public Class mainscn
 
     Private Sub bgconvert_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgconvert.DoWork
         If Not IO.File.Exists(CurDir() & "\data\audiolib.landarel") = True Then
-            loadingbox.Hide()
+            Invoke(New MethodInvoker(AddressOf loadingbox.Hide))
             If IsConnected() Then
                 If MessageBox.Show(aulibnotfounddl.Text, warning.Text, MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = DialogResult.OK Then
                     Application.Restart()
@@ -706,7 +725,7 @@ Public Class mainscn
             Dim convstart As New ProcessStartInfo
 
             converting.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            converting.StartInfo.FileName = Application.StartupPath & "\data\audiolib.landarel"
+            converting.StartInfo.FileName = CurDir() & "\data\audiolib.landarel"
             ' Create new ffmpeg process
             converting.EnableRaisingEvents = False
             converting.StartInfo.UseShellExecute = False                ' Shell should not be used
@@ -722,7 +741,8 @@ Public Class mainscn
 
             ' run the program:
             converting.Start()
-
+            converting.BeginOutputReadLine()
+            Invoke(New MethodInvoker(Sub()
             Label1.Enabled = False
             Label2.Enabled = False
             Label5.Enabled = False
@@ -737,9 +757,12 @@ Public Class mainscn
             statustxt.Text = statustext.Text
             
             loadingbox.Show()
+            End Sub))
+            Dim errors As String = converting.StandardError.ReadToEnd()
             Do While Not converting.HasExited
               
             Loop
+            Invoke(New MethodInvoker(Sub()
             Label1.Enabled = True
             Label2.Enabled = True
             Label5.Enabled = True
@@ -754,8 +777,13 @@ Public Class mainscn
             ComboBox2.Enabled = True
             statustxt.Text = idlestat.Text
             loadingbox.Hide()
+            If converting.ExitCode = 0 Then
+                MsgBox("'" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "'" & confinish.Text, vbInformation)
+            Else
+                MsgBox(errortext.Text & errors.Trim().Split(Chr(13), Chr(10)).Last(), vbCritical)
+            End If
             converting.Close()
-            MsgBox("'" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "'" & confinish.Text, vbInformation)
+            End Sub))
         End If
         
 

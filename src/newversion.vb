@@ -6,6 +6,7 @@ Public Class newversion
         If TextBox3.Text = "dl" Then
             If MessageBox.Show(dlinprogress.Text, mainscn.warning.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
                 e.Cancel = False
+                WC.CancelAsync()
             Else
                 e.Cancel = True
             End If
@@ -27,6 +28,7 @@ Public Class newversion
             Label1.Text = "Fișier descărcat. Acum închideți LANDAREL Audio Converter și instalați versiunea nouă."
         End If
         If mainscn.IsConnected Then
+            Try
             '🔃 Citirea fisierului ce contine noutatile.
             Dim wr As HttpWebRequest = DirectCast(HttpWebRequest.Create("http://updates.example/audio-con/whatsnew.txt"), HttpWebRequest)
             Dim s As HttpWebResponse = DirectCast(wr.GetResponse(), HttpWebResponse)
@@ -39,6 +41,10 @@ Public Class newversion
             Dim sr1 As New System.IO.StreamReader(s1.GetResponseStream())
             Button1.Text = clickheretodl.Text & sr1.ReadToEnd()
             s1.Close()
+            Catch ex As Exception
+                MsgBox(mainscn.serverdown.Text, MsgBoxStyle.Critical)
+                Me.Close()
+            End Try
         Else
             MsgBox(mainscn.serverdown.Text, MsgBoxStyle.Critical)
             Me.Close()
@@ -63,7 +69,10 @@ Public Class newversion
 
     Private Sub WC_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles WC.DownloadProgressChanged
         ProgressBar1.Value = e.ProgressPercentage
-        If ProgressBar1.Value = "100" Then
+    End Sub
+
+    Private Sub WC_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WC.DownloadFileCompleted
+        If e.Error Is Nothing Then
             TextBox3.Text = "nodl"
             Process.Start(SaveFileDialog1.FileName)
             End

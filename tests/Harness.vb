@@ -4,8 +4,8 @@ Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Starts the program's forms as My.Application does, from the build folder the runner is started in
-' (the program reads data\ under CurDir() and Application.StartupPath), and closes the message boxes they open.
+' Starts the program's forms as My.Application does, from the build folder the runner is started in or another
+' folder (the program reads data\ under CurDir()), and closes the message boxes they open.
 Public MustInherit Class Harness
     Implements IDisposable
 
@@ -16,12 +16,12 @@ Public MustInherit Class Harness
     Private WithEvents MessageCloser As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
 
     Protected Shared Function DataFile(name As String) As String
-        Return Path.Combine(Application.StartupPath, "data", name)
+        Return Path.Combine(CurDir(), "data", name)
     End Function
 
     ' Lays out data\ (the audio library's stand-in, padded to libraryLength, and the saved language),
-    ' points the ping at pingHost and opens the main window.
-    Protected Function Start(pingHost As String, Optional language As String = "English", Optional libraryLength As Long = LibrarySize) As mainscn
+    ' points the ping at pingHost and opens the main window, in folder or else the build folder.
+    Protected Function Start(pingHost As String, Optional language As String = "English", Optional libraryLength As Long = LibrarySize, Optional folder As String = Nothing) As mainscn
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         ' Mono caches the config file at its first read and its RefreshSection does nothing: the ping host is set in that cache.
         System.Configuration.ConfigurationManager.AppSettings.Get("PingHost")
@@ -29,7 +29,7 @@ Public MustInherit Class Harness
         Dim settings = CType(configSystem.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(configSystem), System.Configuration.Configuration).AppSettings.Settings
         settings.Remove("PingHost")
         settings.Add("PingHost", pingHost)
-        ChDir(Application.StartupPath)
+        ChDir(If(folder, Application.StartupPath))
         If Directory.Exists("data") Then Directory.Delete("data", True)
         Directory.CreateDirectory("data")
         If language IsNot Nothing Then File.WriteAllText(DataFile("lang.settings.landarel"), language)

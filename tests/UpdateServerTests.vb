@@ -17,6 +17,29 @@ Public Class UpdateServerTests
         Assert.True(main.startbtn.Enabled And main.ComboBox1.Enabled And main.ToolStrip1.Enabled)
     End Sub
 
+    ' The ping host answers, the update server can't be reached.
+    <Theory>
+    <InlineData(LibrarySize)>
+    <InlineData(0)>
+    Sub StartWithTheUpdateServerDownLeavesTheFormUsable(lengthBefore As Long)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Try
+            Dim main = Start("127.0.0.1", libraryLength:=lengthBefore)
+            Pump(Function() Messages.Count > 0, 10)
+            Pump()
+            Assert.False(main.updatebtn.Visible)
+            Assert.Equal(If(lengthBefore > 0, 0, 1), Messages.Count)
+            Assert.All(Messages, Sub(message) Assert.StartsWith("Error: ", message))
+            Assert.Equal(lengthBefore > 0, File.Exists(DataFile("audiolib.landarel")))
+            Assert.False(main.Timer3.Enabled)
+            Assert.Equal(339, main.Height)
+            Assert.True(main.startbtn.Enabled And main.ComboBox1.Enabled And main.ToolStrip1.Enabled)
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+    End Sub
+
     <Fact>
     Sub NewVersionWindowShowsTheServersNewsAndVersion()
         Dim main = Start("127.0.0.1")
