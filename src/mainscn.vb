@@ -86,7 +86,7 @@ Public Class mainscn
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mainscn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Englishckc.Checked Then
             langbox.Text = english.Text
         Else
@@ -382,7 +382,7 @@ Public Class mainscn
         aboutfvb.Show()
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startbtn.Click
+    Private Sub startbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startbtn.Click
 
         If ComboBox1.Text = "Matroska Audio File (.mka)" Then convertto.Text = ("mka")
         If ComboBox1.Text = "Audio Codec 3 File (.ac3)" Then convertto.Text = ("ac3")
@@ -594,7 +594,7 @@ Public Class mainscn
     End Sub
 
 
-    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updatebtn.Click
+    Private Sub updatebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updatebtn.Click
         If IsConnected() = True Then
             Try
                 newversion.Show()
@@ -612,7 +612,7 @@ Public Class mainscn
         newversion.Show()
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles donate.Click
+    Private Sub donate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles donate.Click
         If IsConnected() = True Then
             Try
 
