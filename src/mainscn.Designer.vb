@@ -60,7 +60,7 @@ Partial Class mainscn
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.Label1333 = New System.Windows.Forms.Label()
+        Me.progresslabel = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
@@ -394,7 +394,7 @@ Partial Class mainscn
         Me.GroupBox2.Controls.Add(Me.Label16)
         Me.GroupBox2.Controls.Add(Me.Label15)
         Me.GroupBox2.Controls.Add(Me.Label4)
-        Me.GroupBox2.Controls.Add(Me.Label1333)
+        Me.GroupBox2.Controls.Add(Me.progresslabel)
         Me.GroupBox2.Controls.Add(Me.Label11)
         Me.GroupBox2.Controls.Add(Me.Label10)
         Me.GroupBox2.Controls.Add(Me.Label9)
@@ -443,14 +443,14 @@ Partial Class mainscn
         Me.Label4.TabIndex = 29
         Me.Label4.Text = "Size:"
         '
-        'Label1333
+        'progresslabel
         '
-        Me.Label1333.AutoSize = True
-        Me.Label1333.Location = New System.Drawing.Point(428, 58)
-        Me.Label1333.Name = "Label1333"
-        Me.Label1333.Size = New System.Drawing.Size(46, 13)
-        Me.Label1333.TabIndex = 6
-        Me.Label1333.Text = "Progres:"
+        Me.progresslabel.AutoSize = True
+        Me.progresslabel.Location = New System.Drawing.Point(428, 58)
+        Me.progresslabel.Name = "progresslabel"
+        Me.progresslabel.Size = New System.Drawing.Size(46, 13)
+        Me.progresslabel.TabIndex = 6
+        Me.progresslabel.Text = "Progres:"
         '
         'Label11
         '
@@ -794,7 +794,7 @@ Partial Class mainscn
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Label1333 As System.Windows.Forms.Label
+    Friend WithEvents progresslabel As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents filenamewithoutextensionlabel As System.Windows.Forms.Label
