@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 
 Public Class mainscn
-    Dim ffmpeg As New Process
     Dim infoReader As FileInfo
     Function FileNameWithoutExtension(ByVal FullPath As String) As String
 
@@ -19,7 +18,6 @@ Public Class mainscn
     WithEvents WC As New WebClient
     Private WithEvents WC2 As New WebClient
     Private WithEvents WC3 As New WebClient
-    Dim SourceFile As String, SaveFile As String, sr As IO.StreamReader
     Dim speed As Integer, length As Long
     Dim sw As New Stopwatch
 
@@ -54,8 +52,8 @@ Public Class mainscn
         End If
         ProgressBar1.Value = e.ProgressPercentage
         Label11.Text = CStr(ProgressBar1.Value) & "%"
-        Label8.Text = ((FormatNumber((e.TotalBytesToReceive / 1000), 2)).ToString & " Bytes")
-        Label9.Text = ((FormatNumber((e.BytesReceived / 1000), 2)).ToString & " Bytes")
+        Label8.Text = FormatNumber(e.TotalBytesToReceive / 1000, 2) & " Bytes"
+        Label9.Text = FormatNumber(e.BytesReceived / 1000, 2) & " Bytes"
     End Sub
 
 
@@ -397,7 +395,7 @@ Public Class mainscn
         If ComboBox1.Text = "Windows Media Audio (.wma)" Then convertto.Text = ("wma")
         If ComboBox1.Text = "Ogg Vorbis (.ogg)" Then convertto.Text = ("ogg")
         If ComboBox1.Text = "Audio Interchange File Format (.aiff)" Then convertto.Text = ("aiff")
-        If IO.File.Exists(TextBox2.Text & "\" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "." & convertto.Text) Then
+        If IO.File.Exists(TextBox2.Text & "\" & FileNameWithoutExtension(OpenFileDialog1.FileName) & "." & convertto.Text) Then
             MsgBox(alreadyexists.Text, vbExclamation)
         Else
             Try
@@ -722,7 +720,6 @@ Public Class mainscn
         Else
             Control.CheckForIllegalCrossThreadCalls = False
             Dim converting As New Process
-            Dim convstart As New ProcessStartInfo
 
             converting.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             converting.StartInfo.FileName = CurDir() & "\data\audiolib.landarel"
@@ -735,7 +732,7 @@ Public Class mainscn
             Dim strInput As String
             strInput = TextBox1.Text
             Dim strOutput As String
-            strOutput = TextBox2.Text & "\" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "." & convertto.Text
+            strOutput = TextBox2.Text & "\" & FileNameWithoutExtension(OpenFileDialog1.FileName) & "." & convertto.Text
             converting.StartInfo.Arguments = " -i " & Chr(34) & strInput _
             & Chr(34) & " " & qualitytxt.Text & " " & Chr(34) & strOutput & Chr(34)
 
@@ -778,7 +775,7 @@ Public Class mainscn
             statustxt.Text = idlestat.Text
             loadingbox.Hide()
             If converting.ExitCode = 0 Then
-                MsgBox("'" & FileNameWithoutExtension((OpenFileDialog1.FileName)) & "'" & confinish.Text, vbInformation)
+                MsgBox("'" & FileNameWithoutExtension(OpenFileDialog1.FileName) & "'" & confinish.Text, vbInformation)
             Else
                 MsgBox(errortext.Text & errors.Trim().Split(Chr(13), Chr(10)).Last(), vbCritical)
             End If
